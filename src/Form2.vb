@@ -1,0 +1,106 @@
+Imports System.IO
+Imports System.ComponentModel
+Public Class Form2
+    Dim count As Long
+    Private Sub Form2_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        Form1.Close()
+    End Sub
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            LinkLabel1.Text = FolderBrowserDialog1.SelectedPath
+        End If
+    End Sub
+
+    Private Sub LinkLabel1_Click(sender As Object, e As EventArgs) Handles LinkLabel1.Click
+        Process.Start("explorer.exe", LinkLabel1.Text)
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim Msg As MsgBoxResult
+        Msg = MsgBox("为了防止程序故障，请先备份文件", MsgBoxStyle.OkCancel, "警告")
+        If Msg = MsgBoxResult.Ok Then
+            ' Reset here because Edit keeps adding to count across all subfolders.
+            count = 0
+            Edit(New DirectoryInfo(LinkLabel1.Text + "\"))
+            MsgBox("运行完成,总共" + CStr(count) + "条指令")
+        End If
+    End Sub
+    Sub Edit(DirectorySrc As DirectoryInfo)
+        ' Lines are stored from index 1 to row and index 0 stays unused, so one file can hold at
+        ' most 999999 lines.
+        Dim tempFiles(999999) As String
+        Dim txtreader As StreamReader
+        Dim txtwriter As StreamWriter
+        Dim row As Long
+        Dim fileSrc As FileInfo
+        Dim Temp As String
+        Dim curr_X As Single
+        Dim curr_Y As Single
+        Dim curr_Z As Single
+        Dim i As Integer
+        Dim j As Integer
+        Dim k As Integer
+        Dim tar As String
+        tar = TextBox1.Text
+        For Each fileSrc In DirectorySrc.GetFiles()
+            ' The last 11 characters must equal ".mcfunction" exactly, so the match is
+            ' case-sensitive.
+            If Mid(fileSrc.FullName, Len(fileSrc.FullName) - 10) = ".mcfunction" Then
+                txtreader = New StreamReader(fileSrc.FullName)
+                row = 0
+                Do While Not txtreader.EndOfStream
+                    ' Counts every line read, whether edited or not.
+                    count += 1
+                    row += 1
+                    tempFiles(row) = txtreader.ReadLine
+                Loop
+                txtreader.Close()
+                For i = 1 To row Step 1
+                    For j = 1 To Len(tempFiles(i)) Step 1
+                        If (Mid(tempFiles(i), j, Len(tar))) = tar Then
+                            ' Keeps the line up to the keyword plus the one character after it;
+                            ' for "execute positioned 1 2 3" with j = 9, that is the first 19
+                            ' characters.
+                            Temp = Mid(tempFiles(i), 1, j + Len(tar))
+                            k = j + Len(tar) + 1
+                            While k <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), k, 1) = " "
+                                k += 1
+                            End While
+                            ' Each coordinate runs up to the next space, and Val reads only its
+                            ' leading number.
+                            curr_X = Val(Mid(tempFiles(i), j + Len(tar) + 1, k - (j + Len(tar) + 1)))
+                            ' j is reused here as a scan index, which only works because the loop
+                            ' exits right after the edit.
+                            j = k + 1
+                            While j <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), j, 1) = " "
+                                j += 1
+                            End While
+                            curr_Y = Val(Mid(tempFiles(i), k + 1, j - (k + 1)))
+                            k = j + 1
+                            While k <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), k, 1) = " "
+                                k += 1
+                            End While
+                            curr_Z = Val(Mid(tempFiles(i), j + 1, k - (j + 1)))
+                            curr_X += Val(TextBox2.Text)
+                            curr_Y += Val(TextBox3.Text)
+                            curr_Z += Val(TextBox4.Text)
+                            Temp += curr_X & " " & curr_Y & " " & curr_Z & " " & Mid(tempFiles(i), k + 1)
+                            tempFiles(i) = Temp
+                            ' Only the first keyword in a line is shifted.
+                            Exit For
+                        End If
+                    Next
+                Next
+                txtwriter = New StreamWriter(fileSrc.FullName)
+                For i = 1 To row Step 1
+                    txtwriter.WriteLine(tempFiles(i))
+                Next
+                txtwriter.Flush()
+                txtwriter.Close()
+            End If
+        Next fileSrc
+        For Each DirectoryI In DirectorySrc.GetDirectories()
+            Edit(DirectoryI)
+        Next DirectoryI
+    End Sub
+End Class
