@@ -17,6 +17,10 @@ Public Class Form2
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim Msg As MsgBoxResult
+        If LinkLabel1.Text = "" Then
+            MsgBox("请先选择functions文件夹")
+            Exit Sub
+        End If
         Msg = MsgBox("为了防止程序故障，请先备份文件", MsgBoxStyle.OkCancel, "警告")
         If Msg = MsgBoxResult.Ok Then
             ' Reset here because Edit keeps adding to count across all subfolders.
@@ -34,9 +38,9 @@ Public Class Form2
         Dim row As Long
         Dim fileSrc As FileInfo
         Dim Temp As String
-        Dim curr_X As Single
-        Dim curr_Y As Single
-        Dim curr_Z As Single
+        Dim curr_X As String
+        Dim curr_Y As String
+        Dim curr_Z As String
         Dim i As Integer
         Dim j As Integer
         Dim k As Integer
@@ -57,7 +61,7 @@ Public Class Form2
                 txtreader.Close()
                 For i = 1 To row Step 1
                     For j = 1 To Len(tempFiles(i)) Step 1
-                        If (Mid(tempFiles(i), j, Len(tar))) = tar Then
+                        If tar <> "" AndAlso (Mid(tempFiles(i), j, Len(tar))) = tar Then
                             ' Keeps the line up to the keyword plus the one character after it;
                             ' for "execute positioned 1 2 3" with j = 9, that is the first 19
                             ' characters.
@@ -66,24 +70,24 @@ Public Class Form2
                             While k <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), k, 1) = " "
                                 k += 1
                             End While
-                            ' Each coordinate runs up to the next space, and Val reads only its
-                            ' leading number.
-                            curr_X = Val(Mid(tempFiles(i), j + Len(tar) + 1, k - (j + Len(tar) + 1)))
+                            ' Each coordinate runs up to the next space; one that is not a number,
+                            ' such as ~ or ^, is kept as it stands.
+                            curr_X = Mid(tempFiles(i), j + Len(tar) + 1, k - (j + Len(tar) + 1))
                             ' j is reused here as a scan index, which only works because the loop
                             ' exits right after the edit.
                             j = k + 1
                             While j <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), j, 1) = " "
                                 j += 1
                             End While
-                            curr_Y = Val(Mid(tempFiles(i), k + 1, j - (k + 1)))
+                            curr_Y = Mid(tempFiles(i), k + 1, j - (k + 1))
                             k = j + 1
                             While k <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), k, 1) = " "
                                 k += 1
                             End While
-                            curr_Z = Val(Mid(tempFiles(i), j + 1, k - (j + 1)))
-                            curr_X += Val(TextBox2.Text)
-                            curr_Y += Val(TextBox3.Text)
-                            curr_Z += Val(TextBox4.Text)
+                            curr_Z = Mid(tempFiles(i), j + 1, k - (j + 1))
+                            If IsNumeric(curr_X) Then curr_X = CSng(Val(curr_X) + Val(TextBox2.Text))
+                            If IsNumeric(curr_Y) Then curr_Y = CSng(Val(curr_Y) + Val(TextBox3.Text))
+                            If IsNumeric(curr_Z) Then curr_Z = CSng(Val(curr_Z) + Val(TextBox4.Text))
                             Temp += curr_X & " " & curr_Y & " " & curr_Z & " " & Mid(tempFiles(i), k + 1)
                             tempFiles(i) = Temp
                             ' Only the first keyword in a line is shifted.
