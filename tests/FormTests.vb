@@ -48,12 +48,38 @@ Public Class FormTests
 
     <Fact>
     Public Sub EditShiftsOnlyFirstKeywordOfMcfunctionFiles()
-        Dim a = Write("a.mcfunction", "execute positioned 1 2 3 positioned 4 5 6 run say a", "say hello")
+        Dim a = Write("a.mcfunction", "execute positioned 1 2 3 positioned 4 5 6 run say a", "say hello",
+                      "execute positioned ~ ~1 ^ run say b", "execute positioned as @s run say c", "execute positioned 5 ~ 10 run say d")
         Dim c = Write("c.mcfunction.txt", "execute positioned 1 2 3 run say c")
         Dim d = Write("d.MCFUNCTION", "execute positioned 1 2 3 run say d")
         EditRoot()
-        Assert.Equal({"execute positioned 11 2 -2 positioned 4 5 6 run say a", "say hello"}, System.IO.File.ReadAllLines(a))
+        Assert.Equal({"execute positioned 11 2 -2 positioned 4 5 6 run say a", "say hello",
+                      "execute positioned ~ ~1 ^ run say b", "execute positioned as @s run say c", "execute positioned 15 ~ 5 run say d"},
+                     System.IO.File.ReadAllLines(a))
         Assert.Equal({"execute positioned 1 2 3 run say c"}, System.IO.File.ReadAllLines(c))
         Assert.Equal({"execute positioned 1 2 3 run say d"}, System.IO.File.ReadAllLines(d))
+    End Sub
+
+    <Fact>
+    Public Sub StartWithoutChosenFolderAsksForOneInsteadOfWalkingTheDrive()
+        Dim form As New Form2
+        form.Show()
+        Dim titles As New List(Of String)
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    For Each shown As Form In Application.OpenForms
+                                        If shown.Modal Then
+                                            titles.Add(shown.Text)
+                                            shown.DialogResult = DialogResult.Cancel
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        answer.Start()
+        form.Button2.PerformClick()
+        answer.Stop()
+        form.Close()
+        Assert.Equal(1, titles.Count)
+        Assert.NotEqual("警告", titles(0))
     End Sub
 End Class
