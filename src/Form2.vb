@@ -32,7 +32,7 @@ Public Class Form2
     Sub Edit(DirectorySrc As DirectoryInfo)
         ' Lines are stored from index 1 to row and index 0 stays unused, so one file can hold at
         ' most 999999 lines.
-        Dim tempFiles(999999) As String
+        Dim fileLines(999999) As String
         Dim txtreader As StreamReader
         Dim txtwriter As StreamWriter
         Dim row As Long
@@ -56,40 +56,40 @@ Public Class Form2
                     ' Counts every line read, whether edited or not.
                     count += 1
                     row += 1
-                    tempFiles(row) = txtreader.ReadLine
+                    fileLines(row) = txtreader.ReadLine
                 Loop
                 txtreader.Close()
                 For i = 1 To row Step 1
-                    For j = 1 To Len(tempFiles(i)) Step 1
-                        If tar <> "" AndAlso (Mid(tempFiles(i), j, Len(tar))) = tar Then
+                    For j = 1 To Len(fileLines(i)) Step 1
+                        If tar <> "" AndAlso (Mid(fileLines(i), j, Len(tar))) = tar Then
                             ' Keeps the line up to the keyword plus the one character after it;
                             ' for "execute positioned 1 2 3" with j = 9, that is the first 19
                             ' characters.
-                            Temp = Mid(tempFiles(i), 1, j + Len(tar))
+                            Temp = Mid(fileLines(i), 1, j + Len(tar))
                             k = j + Len(tar) + 1
-                            While k <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), k, 1) = " "
+                            While k <= Len(fileLines(i)) AndAlso Not Mid(fileLines(i), k, 1) = " "
                                 k += 1
                             End While
                             ' Each coordinate runs up to the next space; one that is not a number,
                             ' such as ~ or ^, is kept as it stands.
-                            curr_X = Mid(tempFiles(i), j + Len(tar) + 1, k - (j + Len(tar) + 1))
+                            curr_X = Mid(fileLines(i), j + Len(tar) + 1, k - (j + Len(tar) + 1))
                             ' j is reused here as a scan index, which only works because the loop
                             ' exits right after the edit.
                             j = k + 1
-                            While j <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), j, 1) = " "
+                            While j <= Len(fileLines(i)) AndAlso Not Mid(fileLines(i), j, 1) = " "
                                 j += 1
                             End While
-                            curr_Y = Mid(tempFiles(i), k + 1, j - (k + 1))
+                            curr_Y = Mid(fileLines(i), k + 1, j - (k + 1))
                             k = j + 1
-                            While k <= Len(tempFiles(i)) AndAlso Not Mid(tempFiles(i), k, 1) = " "
+                            While k <= Len(fileLines(i)) AndAlso Not Mid(fileLines(i), k, 1) = " "
                                 k += 1
                             End While
-                            curr_Z = Mid(tempFiles(i), j + 1, k - (j + 1))
+                            curr_Z = Mid(fileLines(i), j + 1, k - (j + 1))
                             If IsNumeric(curr_X) Then curr_X = CSng(Val(curr_X) + Val(TextBox2.Text))
                             If IsNumeric(curr_Y) Then curr_Y = CSng(Val(curr_Y) + Val(TextBox3.Text))
                             If IsNumeric(curr_Z) Then curr_Z = CSng(Val(curr_Z) + Val(TextBox4.Text))
-                            Temp += curr_X & " " & curr_Y & " " & curr_Z & " " & Mid(tempFiles(i), k + 1)
-                            tempFiles(i) = Temp
+                            Temp += curr_X & " " & curr_Y & " " & curr_Z & " " & Mid(fileLines(i), k + 1)
+                            fileLines(i) = Temp
                             ' Only the first keyword in a line is shifted.
                             Exit For
                         End If
@@ -97,7 +97,7 @@ Public Class Form2
                 Next
                 txtwriter = New StreamWriter(fileSrc.FullName)
                 For i = 1 To row Step 1
-                    txtwriter.WriteLine(tempFiles(i))
+                    txtwriter.WriteLine(fileLines(i))
                 Next
                 txtwriter.Flush()
                 txtwriter.Close()
